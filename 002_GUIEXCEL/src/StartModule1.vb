@@ -48,7 +48,7 @@ Module StartModule1
             Dim strLine() As String
             Dim strWord As String
 
-            Dim fileStream As New FileStream(file, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
+            Dim fileStream As New FileStream(Trim(file), IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
             Dim fileReader As New StreamReader(fileStream)
 
             Dim strLineTrim As String
