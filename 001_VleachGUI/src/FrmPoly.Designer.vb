@@ -277,7 +277,6 @@ Partial Public Class FrmPoly
         Me.DataGrid1.RowHeaderWidth = 20
         Me.DataGrid1.Size = New System.Drawing.Size(370, 126)
         Me.DataGrid1.TabIndex = 0
-        Me.DataGrid1.TableStyles.AddRange(New System.Windows.Forms.DataGridTableStyle() {Me.DataGridTableStyle1, Me.DataGridTableStyle2})
         '
         'DataGridTableStyle1
         '
@@ -325,6 +324,7 @@ Partial Public Class FrmPoly
         Me.DataGridTableStyle2.GridColumnStyles.AddRange(New System.Windows.Forms.DataGridColumnStyle() {Me.DataGridTextBoxColumn5, Me.DataGridTextBoxColumn6, Me.DataGridTextBoxColumn7, Me.DataGridTextBoxColumn8})
         Me.DataGridTableStyle2.HeaderForeColor = System.Drawing.SystemColors.ControlText
         Me.DataGridTableStyle2.MappingName = AppReader.GetValue("DataGridTableStyle2.MappingName", GetType(System.String))
+        Me.DataGrid1.TableStyles.AddRange(New System.Windows.Forms.DataGridTableStyle() {Me.DataGridTableStyle1, Me.DataGridTableStyle2})
         Me.DataGridTableStyle2.RowHeaderWidth = 15
         '
         'DataGridTextBoxColumn5

@@ -10,6 +10,9 @@ Partial Public Class FrmPoly
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
+        ' Under Mono the designer's bindings reach their data only when the form's BindingContext
+        ' is set before the form is created.
+        Me.BindingContext = New BindingContext
         ds = d
         pForm = pf
 
@@ -33,7 +36,7 @@ Partial Public Class FrmPoly
         DataView1.RowFilter = "PolyTitle = '" & editPolyTitle.Text.Replace("'", "''") & "'"
 
         'bind reference datatable to reference values in xml file
-        f = Application.StartupPath & "\Systemfiles\RefData.ref"
+        f = Application.StartupPath & "\SystemFiles\RefData.ref"
         readXMLdata(f, XmlSchema_refData1)
         aChanges()
 

@@ -186,6 +186,7 @@ Partial Class MIDImainAPP
         Me.mainTabCTL.SelectedIndex = 0
         Me.mainTabCTL.Size = New System.Drawing.Size(240, 600)
         Me.mainTabCTL.TabIndex = 0
+        Me.mainTabCTL.TabStop = False
         '
         'Projects
         '

@@ -94,6 +94,8 @@ Public Class MIDImainAPP
     End Sub
 
     Private Sub MIDImainAPP_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        ' Application.Exit in closeproject raises Closing again; that call lets the window close.
+        If closeFlag Then Exit Sub
         ' The project list is written before the close can be cancelled, so it is saved even if
         ' the user then backs out.
         saveDIR()

@@ -19,6 +19,9 @@ Public Class VleachInput
 
         'Add any initialization after the InitializeComponent() call
 
+        ' Under Mono the designer's bindings reach their data only when the form's BindingContext
+        ' is set before the form is created.
+        Me.BindingContext = New BindingContext
         projectPath = ppath
         pFilename = pPathName
         projName = pName
@@ -53,7 +56,7 @@ Public Class VleachInput
         ' run.
         Me.fmPoly = New FrmPoly(XmlSchemaInit1, Me.pForm)
         Me.fmPoly.MdiParent = Me.MdiParent
-        RefData1 = Application.StartupPath & "\Systemfiles\RefData.ref"
+        RefData1 = Application.StartupPath & "\SystemFiles\RefData.ref"
         readXMLdata(RefData1, XmlSchema_refData1)
 
         'load actproj tree
@@ -249,12 +252,12 @@ skipCheck:
         Try
             ' Removes the whole output folder so a failed run cannot leave older result files for
             ' copyTOproject to pick up. Errors are ignored here and when the folder is recreated.
-            System.IO.Directory.Delete(Application.StartupPath & "\ModelOUT\", True)
+            System.IO.Directory.Delete(Application.StartupPath & "\ModelOut\", True)
         Catch ex As Exception
         End Try
 
         Try
-            Directory.CreateDirectory(Application.StartupPath & "\ModelOUT\")
+            Directory.CreateDirectory(Application.StartupPath & "\ModelOut\")
         Catch ex As Exception
 
         End Try

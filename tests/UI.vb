@@ -1,0 +1,59 @@
+''' <summary>
+''' Answers the modal dialogs and message boxes a test's action opens, as a user would, and keeps
+''' the caption of each one it answered.
+''' </summary>
+Public Module UI
+    Public Captions As New List(Of String)
+
+    ''' <summary>
+    ''' Runs action; each modal form it opens is handed in turn to the next answer, which fills it
+    ''' in and returns the DialogResult that closes it.
+    ''' </summary>
+    Public Sub Answering(ByVal action As Action, ByVal ParamArray answers() As Func(Of Form, DialogResult))
+        Dim queue As New Queue(Of Func(Of Form, DialogResult))(answers)
+        Dim timer As New Timer With {.Interval = 150}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms
+                                       If f.Modal AndAlso f.Visible AndAlso queue.Count > 0 Then
+                                           Captions.Add(f.Text)
+                                           f.DialogResult = queue.Dequeue()(f)
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        Captions.Clear()
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+    End Sub
+
+    Public Function Reply(ByVal result As DialogResult) As Func(Of Form, DialogResult)
+        Return Function(f As Form) result
+    End Function
+
+    ''' <summary>Starts the main window on the project list as it was first shipped.</summary>
+    Public Function StartMain() As MIDImainAPP
+        Dim list As String = Application.StartupPath & "\SystemFiles\ProjectDir.pds"
+        If Not File.Exists(list & ".orig") Then File.Copy(list, list & ".orig")
+        File.Copy(list & ".orig", list, True)
+        Dim main As New MIDImainAPP
+        main.Show()
+        Return main
+    End Function
+
+    ''' <summary>Closes the window without the save and exit steps of a user's close.</summary>
+    Public Sub Finish(ByVal main As MIDImainAPP)
+        main.closeFlag = True
+        main.Dispose()
+    End Sub
+
+    Public Sub Pump()
+        For i As Integer = 1 To 5
+            Application.DoEvents()
+        Next
+    End Sub
+End Module
