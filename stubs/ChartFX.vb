@@ -1,7 +1,8 @@
 ' Stand-in for SoftwareFX ChartFX, a commercial chart renderer that is not on this machine.
 ' It holds only the members and types that VleachOutputGraph and RamChlorOuput name, and keeps
-' what is set. It paints its first title and each YData column of its DataSource against the X
-' column (or the row order) as a plain line, and nothing more.
+' what is set. It paints its titles and each YData column of its DataSource against the X column
+' (or the row order) as a plain line, with the axis range and the Label column's values beside the
+' points, and nothing more.
 Imports System.Drawing
 
 Namespace Global.SoftwareFX.ChartFX
@@ -264,8 +265,14 @@ Namespace Global.SoftwareFX.ChartFX
             Dim g As Graphics = e.Graphics
             Dim titleFont As Font = Font
             If Titles.Count > 0 AndAlso Titles(0).Font IsNot Nothing Then titleFont = Titles(0).Font
-            If Titles.Count > 0 Then g.DrawString(Titles(0).Text, titleFont, Brushes.Black, 10, 5)
-            Dim area As New Rectangle(50, 40, Width - 70, Height - 80)
+            Dim top As Single = 5
+            For Each t As TitleDockable In Titles
+                If t.Text <> "" Then
+                    g.DrawString(t.Text, If(t.Font, titleFont), Brushes.Black, 10, top)
+                    top += g.MeasureString(t.Text, If(t.Font, titleFont)).Height
+                End If
+            Next
+            Dim area As New Rectangle(60, CInt(top) + 10, Width - 80, Height - CInt(top) - 50)
             If area.Width <= 0 OrElse area.Height <= 0 Then Exit Sub
             g.DrawRectangle(Pens.Black, area)
             If table Is Nothing OrElse table.Rows.Count = 0 Then Exit Sub
@@ -273,7 +280,16 @@ Namespace Global.SoftwareFX.ChartFX
             Dim y0 As Double = AxisY.Min, y1 As Double = AxisY.Max
             If x1 = x0 Then x1 = x0 + 1
             If y1 = y0 Then y1 = y0 + 1
+            g.DrawString(y1.ToString("G4"), Font, Brushes.Black, 2, area.Top)
+            g.DrawString(y0.ToString("G4"), Font, Brushes.Black, 2, area.Bottom - 12)
+            g.DrawString(x0.ToString("G4"), Font, Brushes.Black, area.Left, area.Bottom + 2)
+            g.DrawString(x1.ToString("G4"), Font, Brushes.Black, area.Right - 40, area.Bottom + 2)
+            g.DrawString(AxisX.Title.Text, Font, Brushes.Black, area.Left + area.Width \ 2 - 60, area.Bottom + 16)
             Dim xc As Integer = XColumn()
+            Dim lc As Integer = -1
+            For i As Integer = 0 To table.Columns.Count - 1
+                If DataType(i) = ChartFX.DataType.Label Then lc = i
+            Next
             Dim colours() As Color = {Color.Blue, Color.Red, Color.Green, Color.Orange, Color.Purple, Color.Brown, Color.Black}
             Dim n As Integer = 0
             g.SetClip(area)
@@ -283,6 +299,7 @@ Namespace Global.SoftwareFX.ChartFX
                     For r As Integer = 0 To table.Rows.Count - 1
                         Dim xv As Double = Value(r, xc), yv As Double = Value(r, c)
                         If Not Double.IsNaN(xv) AndAlso Not Double.IsNaN(yv) Then
+                            If lc >= 0 AndAlso n = 0 Then g.DrawString(CStr(table.Rows(r)(lc)), Font, Brushes.Gray, CSng(area.Left + (xv - x0) / (x1 - x0) * area.Width) + 4, CSng(area.Bottom - (yv - y0) / (y1 - y0) * area.Height) - 6)
                             points.Add(New PointF(CSng(area.Left + (xv - x0) / (x1 - x0) * area.Width), CSng(area.Bottom - (yv - y0) / (y1 - y0) * area.Height)))
                         End If
                     Next

@@ -690,7 +690,7 @@ Public Class MIDImainAPP
             strtemp = strtemp & FileListBox1.SelectedItem
             Dim proc As New System.Diagnostics.Process
             proc.EnableRaisingEvents = False
-            proc.Start(Application.StartupPath & "\SystemFiles\GUI_EXCEL.EXE", strtemp)
+            proc.Start(Application.StartupPath & "\SystemFiles\GUI_EXCEL.EXE", """" & strtemp & """")
         Catch
             MsgBox("Error: Unable to create Excel Application", , "Error")
         End Try

@@ -74,7 +74,7 @@ Public Class VleachOutputGraph
         Dim sr As StreamReader
         Try
             Dim tlin, newTime As String
-            filename = projOrg.actFlderPath & "\" & filename & ".Dat"
+            filename = projOrg.actFlderPath & "\" & filename & ".dat"
             fs = New FileStream(filename, FileMode.Open, FileAccess.ReadWrite)
             sr = New StreamReader(fs)
             If RadioButton2.Checked Then

@@ -40,5 +40,6 @@ Public Class frmOutputFile
     Public Sub showFiles(ByVal path As String)
         Me.Text = "Output File - " & path
         TextBox1.Text = File.ReadAllText(path)
+        TextBox1.Select(0, 0)
     End Sub
 End Class
