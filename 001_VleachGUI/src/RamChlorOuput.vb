@@ -271,6 +271,10 @@ Public Class RamChlorOuput
                 End If
             End If
             found = False
+            Dim tbl As New DataTable
+            For Each p In (If(RadioButton3.Checked, "Time,X,", "Time,X,Y,Z,") & String.Join(",", arrName, 0, 4) & ",Total").Split(",")
+                tbl.Columns.Add(p, GetType(Double))
+            Next
             ' Rows of one time must be contiguous: after the first match, the first row with
             ' another time ends the scan.
             Do While (myString <> Nothing Or Trim(myString) <> "")
@@ -281,14 +285,16 @@ Public Class RamChlorOuput
                         If (RadioButton1.Checked = True) Then
 
                             If ((CDbl(splitOut(2)) = CDbl(ListBox2.SelectedItem)) And (CDbl(splitOut(3)) = CDbl(Me.ListBox3.SelectedItem))) Then
-
+                                tbl.Rows.Add(splitOut)
 
                             End If
                         Else
                             If ((CDbl(splitOut(2)) = CDbl(Me.ListBox2.SelectedItem)) And (CDbl(splitOut(3)) = 0)) Then
-
+                                tbl.Rows.Add(splitOut)
                             End If
                         End If
+                    Else
+                        tbl.Rows.Add(splitOut)
                     End If
                     found = True
 
@@ -301,6 +307,8 @@ Public Class RamChlorOuput
                 End If
                 myString = rd.ReadLine
             Loop
+            Chart1.DataSource = tbl
+            DataGrid4.DataSource = tbl
 
             rd.Close()
             strm.Close()
