@@ -244,6 +244,7 @@ Public Class MIDImainAPP
                 Dim strPrjN, strPrjPath, locationPath, fileName As String
 
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
+                    SaveFileDialog1.FileName = WindowsPath(SaveFileDialog1.FileName)
 
                     projectType = "VLEACH"
                     strPrjN = SaveFileDialog1.FileName ''//PATH WITH PREVIOUS NAME
@@ -345,6 +346,7 @@ Public Class MIDImainAPP
                 SaveFileDialog1.Filter = "Creates Project Folder\Project File|z.vlh"
 
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
+                    SaveFileDialog1.FileName = WindowsPath(SaveFileDialog1.FileName)
                     ''//PATH WITH PREVIOUS NAME
                     strPrjN = SaveFileDialog1.FileName
                     strPrjN = strPrjN.Remove(SaveFileDialog1.FileName.LastIndexOf("."), SaveFileDialog1.FileName.Length - SaveFileDialog1.FileName.LastIndexOf("."))
@@ -476,6 +478,7 @@ Public Class MIDImainAPP
         Dim Ntree As System.Windows.Forms.TreeNode
 
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            OpenFileDialog1.FileName = WindowsPath(OpenFileDialog1.FileName)
             ' Example: "C:\P\Site1\Site1.vlh" gives treeName "Site1" and Path "C:\P\Site1\". The
             ' path keeps its trailing backslash so it can be compared with row(2).
             treeName = OpenFileDialog1.FileName.Substring(OpenFileDialog1.FileName.LastIndexOf("\") + 1, OpenFileDialog1.FileName.LastIndexOf(".") - OpenFileDialog1.FileName.LastIndexOf("\") - 1)
@@ -546,7 +549,7 @@ Public Class MIDImainAPP
         Dim proc As New System.Diagnostics.Process
         Try
             proc.EnableRaisingEvents = False
-            proc.Start(Application.StartupPath & "\UserManuals\Vleach.pdf")
+            proc.Start("xdg-open", "'" & Application.StartupPath & "\UserManuals\Vleach.pdf'")
 
         Catch ex As Exception
 
@@ -708,7 +711,7 @@ Public Class MIDImainAPP
         Else
             strStartupPath = Application.StartupPath & "\Projects"
         End If
-        Process.Start("IEXPLORE.EXE", strStartupPath)
+        Process.Start("IEXPLORE.EXE", "'" & strStartupPath & "'")
 
     End Sub
 
@@ -744,7 +747,7 @@ Public Class MIDImainAPP
 
             strStartupPath = Label8.Text
 
-            Process.Start("IEXPLORE.EXE", strStartupPath)
+            Process.Start("IEXPLORE.EXE", "'" & strStartupPath & "'")
         End If
     End Sub
 
@@ -754,7 +757,7 @@ Public Class MIDImainAPP
         Dim proc As New System.Diagnostics.Process
         Try
             proc.EnableRaisingEvents = False
-            proc.Start(Application.StartupPath & "\UserManuals\WinInterface_Manual.pdf")
+            proc.Start("xdg-open", "'" & Application.StartupPath & "\UserManuals\WinInterface_Manual.pdf'")
 
         Catch ex As Exception
 
@@ -823,7 +826,7 @@ Public Class MIDImainAPP
         Dim proc As New System.Diagnostics.Process
         Try
             proc.EnableRaisingEvents = False
-            proc.Start(Application.StartupPath & "\VLEACH HELP.chm")
+            proc.Start("xdg-open", "'" & Application.StartupPath & "\VLEACH HELP.chm'")
         Catch ex As Exception
             MsgBox("Couldn't Start Help File", , "Error")
         End Try

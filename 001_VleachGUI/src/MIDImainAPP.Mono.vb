@@ -16,4 +16,13 @@ Partial Class MIDImainAPP
             End If
         Next
     End Sub
+
+    ''' <summary>
+    ''' Mono's file dialogs answer with "/" paths; the code that reads them takes the name and
+    ''' folder apart at "\". A path below the program's folder keeps that folder as
+    ''' Application.StartupPath spells it, so it matches the paths the project list holds.
+    ''' </summary>
+    Private Function WindowsPath(ByVal path As String) As String
+        Return path.Replace("/", "\").Replace(Application.StartupPath.Replace("/", "\"), Application.StartupPath)
+    End Function
 End Class
