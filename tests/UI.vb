@@ -51,6 +51,24 @@ Public Module UI
         main.Dispose()
     End Sub
 
+    ''' <summary>Types a file name into Mono's file dialog, as "/" path, and presses its Open or Save button.</summary>
+    Public Function Choose(ByVal path As String) As Func(Of Form, DialogResult)
+        Return Function(f As Form)
+                   Dim controls As New List(Of Control)
+                   Dim pending As New Queue(Of Control)(New Control() {f})
+                   While pending.Count > 0
+                       Dim c As Control = pending.Dequeue()
+                       controls.Add(c)
+                       For Each child As Control In c.Controls
+                           pending.Enqueue(child)
+                       Next
+                   End While
+                   controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path.Replace("\", "/")
+                   controls.OfType(Of Button)().First(Function(b) b.Text = "Open" Or b.Text = "Save").PerformClick()
+                   Return f.DialogResult
+               End Function
+    End Function
+
     Public Sub Pump()
         For i As Integer = 1 To 5
             Application.DoEvents()

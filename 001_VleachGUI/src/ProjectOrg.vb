@@ -28,6 +28,8 @@ Public Class ProjectOrg
             ds1.Tables(0).Rows(0).Delete()
             ds1.AcceptChanges()
             Call addProject(Application.StartupPath & "\Projects\Sample\", "Sample", "VLEACH")
+            ' loadTree adds the path of every row, Sample's included.
+            pathTree.Nodes(0).Nodes.Clear()
         End If
         Call loadTree()
     End Sub
