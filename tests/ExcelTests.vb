@@ -13,6 +13,7 @@ Public Class ExcelTests
             GUI_EXCEL.StartModule1.Main({path})
         Finally
             Console.SetOut(out)
+            TakeQuit()
         End Try
         Assert.Equal("1	1	Time|1	2	Spill|1	3	Total|2	1	0.000|2	2	1.5|2	3	2.5|3	1	1.000|3	2	1.4|3	3	2.3|", cells.ToString().Replace(vbCrLf, "|").Replace(vbLf, "|"))
     End Sub
@@ -28,6 +29,7 @@ Public Class ExcelTests
             Answering(Sub() GUI_EXCEL.StartModule1.Main({"/no/such/file.dat"}), Reply(DialogResult.OK))
         Finally
             Console.SetOut(out)
+            TakeQuit()
         End Try
         Assert.Equal({"EXCEL Export Error"}, Captions)
         Assert.Equal("", cells.ToString())

@@ -55,3 +55,113 @@ Public Class ProjectTests
         Finish(main)
     End Sub
 End Class
+
+Public Class ProjectFileTests
+
+    ''' <summary>Job 5: a project file opened from another folder is listed once, however often it is opened.</summary>
+    <Fact>
+    Public Sub OpenedProjectFileIsListedOnce()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "vleach" & Guid.NewGuid().ToString("N"), "Site3") & "/"
+        Directory.CreateDirectory(dir)
+        File.Copy(Application.StartupPath & "\Projects\Sample\Sample.vlh", dir & "Site3.vlh")
+        Dim main As MIDImainAPP = StartMain()
+        For i As Integer = 1 To 2
+            Answering(Sub() main.MenuItem21.PerformClick(), Choose(dir & "Site3.vlh"))
+            Assert.Equal({"Sample", "Site3"}, ProjectTests.Listed(main))
+            Assert.Equal("Site3", main.projOrg.actName)
+            Assert.Equal(dir.Replace("/", "\"), main.projOrg.actFlderPath)
+            Answering(Sub() main.MenuItem17.PerformClick(), Reply(DialogResult.No))
+        Next
+        Finish(main)
+    End Sub
+
+    ''' <summary>Job 8: Save writes the edits to the .vlh; Save As makes a new project with them and opens it.</summary>
+    <Fact>
+    Public Sub SaveAndSaveAsKeepTheEdits()
+        Dim dir As String = ProjectTests.Folder("Saved")
+        Dim copy As String = ProjectTests.Folder("SavedCopy")
+        Dim main As MIDImainAPP = StartMain()
+        Answering(Sub() main.MenuItem3.PerformClick(), ProjectTests.Fill("Saved", "Sample"))
+        main.vForm.editSimTime.Text = "35"
+        main.vForm.editSimTime.DataBindings(0).WriteValue()
+        main.MenuItem6.PerformClick()
+        Answering(Sub() main.MenuItem17.PerformClick(), Reply(DialogResult.No))
+        main.mainTR.SelectedNode = main.mainTR.Nodes(0).Nodes(1)
+        main.MenuItem13.PerformClick()
+        Assert.Equal("35", main.vForm.editSimTime.Text)
+
+        main.vForm.editSimTime.Text = "45"
+        main.vForm.editSimTime.DataBindings(0).WriteValue()
+        Answering(Sub() main.MenuItem7.PerformClick(), Choose(copy.TrimEnd("\"c) & ".vlh"))
+        Assert.Equal({"Sample", "Saved", "SavedCopy"}, ProjectTests.Listed(main))
+        Assert.Equal("SavedCopy", main.projOrg.actName)
+        Assert.Equal("45", main.vForm.editSimTime.Text)
+        Finish(main)
+    End Sub
+
+    ''' <summary>Job 13: Close with Cancel keeps the project open, Don't Save drops the edits, Save keeps them.</summary>
+    <Fact>
+    Public Sub CloseDialogCancelsDiscardsOrSaves()
+        ProjectTests.Folder("Closing")
+        Dim main As MIDImainAPP = StartMain()
+        Answering(Sub() main.MenuItem3.PerformClick(), ProjectTests.Fill("Closing", "Sample"))
+        main.vForm.editTitle.Text = "Edited"
+        main.vForm.editTitle.DataBindings(0).WriteValue()
+        Answering(Sub() main.MenuItem17.PerformClick(), Reply(DialogResult.Cancel))
+        Assert.Equal({"Close Project"}, Captions)
+        Assert.Equal("VLEACH", main.projectType)
+        Answering(Sub() main.MenuItem17.PerformClick(), Reply(DialogResult.No))
+        Assert.Equal("None", main.projectType)
+        main.MenuItem13.PerformClick()
+        Assert.Equal("Sample Project - TCE", main.vForm.editTitle.Text)
+        main.vForm.editTitle.Text = "Edited"
+        main.vForm.editTitle.DataBindings(0).WriteValue()
+        Answering(Sub() main.MenuItem17.PerformClick(), Reply(DialogResult.OK))
+        main.MenuItem13.PerformClick()
+        Assert.Equal("Edited", main.vForm.editTitle.Text)
+        Finish(main)
+    End Sub
+
+    ''' <summary>Job 13: Exit saves the project list; the next start shows it as it was left.</summary>
+    <Fact>
+    Public Sub ExitSavesTheProjectList()
+        ProjectTests.Folder("Kept")
+        Dim main As MIDImainAPP = StartMain()
+        Answering(Sub() main.MenuItem3.PerformClick(), ProjectTests.Fill("Kept", Nothing))
+        Answering(Sub() main.MenuItem18.PerformClick(), Reply(DialogResult.No))
+        TakeQuit()
+        Assert.True(main.IsDisposed Or Not main.Visible)
+        Dim again As New MIDImainAPP
+        again.Show()
+        Assert.Equal({"Sample", "Kept"}, ProjectTests.Listed(again))
+        again.mainTR.SelectedNode = again.mainTR.Nodes(0).Nodes(1)
+        again.MenuItem13.PerformClick()
+        Assert.Equal("Kept", again.projOrg.actName)
+        Finish(again)
+    End Sub
+
+    ''' <summary>Job 14: Remove drops a project from the list but not its folder; Delete drops both.</summary>
+    <Fact>
+    Public Sub RemoveKeepsTheFolderAndDeleteDropsIt()
+        Dim removed As String = ProjectTests.Folder("Removed"), deleted As String = ProjectTests.Folder("Deleted")
+        Dim main As MIDImainAPP = StartMain()
+        Answering(Sub() main.MenuItem3.PerformClick(), ProjectTests.Fill("Removed", Nothing))
+        Answering(Sub() main.MenuItem17.PerformClick(), Reply(DialogResult.No))
+        Answering(Sub() main.MenuItem3.PerformClick(), ProjectTests.Fill("Deleted", Nothing))
+        Answering(Sub() main.MenuItem17.PerformClick(), Reply(DialogResult.No))
+
+        main.mainTR.SelectedNode = main.mainTR.Nodes(0).Nodes(1)
+        Answering(Sub() main.MenuItem20.PerformClick(), Reply(DialogResult.Yes))
+        Assert.Equal({"Remove Project"}, Captions)
+        Assert.Equal({"Sample", "Deleted"}, ProjectTests.Listed(main))
+        Assert.True(File.Exists(removed & "Removed.vlh"))
+
+        main.mainTR.SelectedNode = main.mainTR.Nodes(0).Nodes(1)
+        Answering(Sub() main.MenuItem16.PerformClick(), Reply(DialogResult.Yes))
+        Assert.Equal({"Sample"}, ProjectTests.Listed(main))
+        Assert.False(Directory.Exists(deleted))
+        main.mainTR.SelectedNode = main.mainTR.Nodes(0).Nodes(0)
+        Assert.Equal(Application.StartupPath & "\Projects\Sample\", main.Label8.Text)
+        Finish(main)
+    End Sub
+End Class

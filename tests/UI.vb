@@ -31,8 +31,17 @@ Public Module UI
         End Try
     End Sub
 
+    ''' <summary>Presses the button named after result (a message box's Yes, No, OK), or else closes with result.</summary>
     Public Function Reply(ByVal result As DialogResult) As Func(Of Form, DialogResult)
-        Return Function(f As Form) result
+        Return Function(f As Form)
+                   For Each b As Button In f.Controls.OfType(Of Button)()
+                       If b.Text.Replace("&", "") = result.ToString() Then
+                           b.PerformClick()
+                           Return f.DialogResult
+                       End If
+                   Next
+                   Return result
+               End Function
     End Function
 
     ''' <summary>Starts the main window on the project list as it was first shipped.</summary>
@@ -68,6 +77,18 @@ Public Module UI
                    Return f.DialogResult
                End Function
     End Function
+
+    ''' <summary>
+    ''' Application.Exit leaves a quit message that would end the next modal loop at once; a
+    ''' throwaway dialog takes it.
+    ''' </summary>
+    Public Sub TakeQuit()
+        Using f As New Form, t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub() f.Close()
+            t.Start()
+            f.ShowDialog()
+        End Using
+    End Sub
 
     Public Sub Pump()
         For i As Integer = 1 To 5

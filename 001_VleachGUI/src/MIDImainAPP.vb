@@ -604,9 +604,9 @@ Public Class MIDImainAPP
                 ' failed.
                 projOrg.del(mainTR.SelectedNode.Parent.Index, mainTR.SelectedNode.Index)
                 ' The loop is left right after this, because deleting a row can change the
-                ' collection being enumerated. The deletion is committed by saveDIR.
-                row.Delete()
-                mainTR.Nodes.Remove(mainTR.SelectedNode)
+                ' collection being enumerated. The row goes at once: removing its node raises AfterSelect.
+                XmlSchemaProj11.Tables(0).Rows.Remove(row)
+                mainTR.SelectedNode.Remove()
                 Exit Sub
             End If
         Next
@@ -664,8 +664,8 @@ Public Class MIDImainAPP
             If row(1) = treeName And row(2) = projOrg.retrievePath(mainTR.SelectedNode.Parent.Index, mainTR.SelectedNode.Index) Then
 
                 projOrg.del(mainTR.SelectedNode.Parent.Index, mainTR.SelectedNode.Index)
-                row.Delete()
-                mainTR.Nodes.Remove(mainTR.SelectedNode)
+                XmlSchemaProj11.Tables(0).Rows.Remove(row)
+                mainTR.SelectedNode.Remove()
                 ' Unlike deletion, removal commits at once.
                 XmlSchemaProj11.AcceptChanges()
 

@@ -111,7 +111,7 @@ Public Class ProjectOrg
     End Function
     Sub del(ByVal rootIDX As Integer, ByVal itemIDX As Integer)
         ' Removes the path only; the name node and the dataset row stay.
-        pathTree.Nodes.Remove(pathTree.Nodes(rootIDX).Nodes(itemIDX))
+        pathTree.Nodes(rootIDX).Nodes(itemIDX).Remove()
     End Sub
     Sub addProject(ByVal filename As String, ByVal projname As String, ByVal type As String)
         Dim itm(2) As String
