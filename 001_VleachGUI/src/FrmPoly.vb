@@ -10,9 +10,9 @@ Partial Public Class FrmPoly
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
-        ' Under Mono the designer's bindings reach their data only when the form's BindingContext
-        ' is set before the form is created.
-        Me.BindingContext = New BindingContext
+        ' A child window shares its MDI parent's BindingContext, as on Windows; Mono hands it to
+        ' the designer's bindings only when it is set before the form is created.
+        Me.BindingContext = pf.BindingContext
         ds = d
         pForm = pf
 

@@ -25,4 +25,20 @@ Partial Class MIDImainAPP
     Private Function WindowsPath(ByVal path As String) As String
         Return path.Replace("/", "\").Replace(Application.StartupPath.Replace("/", "\"), Application.StartupPath)
     End Function
+
+    ''' <summary>
+    ''' Windows shows a bound row's new values as soon as code changes them; Mono's bindings show
+    ''' them only when their list is refreshed, so each change to a row of data refreshes it.
+    ''' </summary>
+    Public Sub ShowRowChanges(ByVal data As DataSet)
+        Dim table As DataTable
+        For Each table In data.Tables
+            AddHandler table.RowChanged, Sub(sender As Object, e As DataRowChangeEventArgs)
+                                             If e.Action = DataRowAction.Change Then
+                                                 CType(BindingContext(e.Row.Table), CurrencyManager).Refresh()
+                                                 CType(BindingContext(data, e.Row.Table.TableName), CurrencyManager).Refresh()
+                                             End If
+                                         End Sub
+        Next
+    End Sub
 End Class

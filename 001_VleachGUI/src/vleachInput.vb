@@ -19,9 +19,10 @@ Public Class VleachInput
 
         'Add any initialization after the InitializeComponent() call
 
-        ' Under Mono the designer's bindings reach their data only when the form's BindingContext
-        ' is set before the form is created.
-        Me.BindingContext = New BindingContext
+        ' A child window shares its MDI parent's BindingContext, as on Windows; Mono hands it to
+        ' the designer's bindings only when it is set before the form is created.
+        Me.BindingContext = midi.BindingContext
+        midi.ShowRowChanges(XmlSchemaInit1)
         projectPath = ppath
         pFilename = pPathName
         projName = pName
@@ -46,6 +47,8 @@ Public Class VleachInput
         Dim RefData1 As String
         saveFlag = False
         cancelFlag = False
+        ' Mono's DataGrid refuses a new current row until it has a window, even while hidden.
+        DataGrid1.Handle.ToString()
         pForm.MenuItem8.Enabled = True
         pForm.MenuItem21.Enabled = False
         pForm.MenuItem3.Enabled = False
@@ -341,6 +344,8 @@ skipCheck:
 
     Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         Dim LRow As DataRow
+        ' Read before the commit, which clears the list's selection under Mono.
+        Dim selected As Object = ListBox1.SelectedValue
 
         ' Committing first makes every row Unchanged, so Delete only marks rows and the For Each
         ' loops keep running. Deleted cell rows are skipped by the RowState test.
@@ -348,7 +353,7 @@ skipCheck:
 
         For Each LRow In XmlSchemaInit1.Tables(1).Rows
             ' Look for the Reference in the poly table and remove it
-            If ListBox1.SelectedValue = LRow(0) Then
+            If selected = LRow(0) Then
                 ' remove the selected node from the PolySelected
                 Dim nodess As TreeNode
 
