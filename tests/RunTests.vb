@@ -39,3 +39,32 @@ Public Class RunTests
         Finish(main)
     End Sub
 End Class
+
+Public Class RunInputTests
+
+    ''' <summary>
+    ''' A polygon with no initial concentrations runs (checkParameters gives it a zero row); an
+    ''' input the model refuses ends in the run's error message and no output files.
+    ''' </summary>
+    <Fact>
+    Public Sub PolygonWithoutConcentrationsRunsAndARefusedInputIsReported()
+        Dim dir As String = ProjectTests.Folder("NoConc")
+        Dim main As MIDImainAPP = StartMain()
+        Answering(Sub() main.MenuItem3.PerformClick(), ProjectTests.Fill("NoConc", Nothing))
+        Answering(Sub() EditTests.Click(main.vForm.LinkLabel1), Function(f As Form)
+                                                                     CType(f, NewPolygon).Button1.PerformClick()
+                                                                     Return f.DialogResult
+                                                                 End Function)
+        Answering(Sub() main.MenuItem19.PerformClick(), Reply(DialogResult.OK))
+        Assert.Equal({"VLEACH"}, Captions)
+        Assert.Contains("   10   10         0", File.ReadAllLines(dir & "NoConc.inp"))
+        Assert.Equal(11, File.ReadAllLines(dir & "NoConc_GWIMP.dat").Length)
+
+        File.Delete(dir & "NoConc_GWIMP.dat")
+        main.vForm.XmlSchemaInit1.Tables("PolyData").Rows(0)("VolumetricWaterCont") = 0
+        Answering(Sub() main.MenuItem19.PerformClick(), Reply(DialogResult.OK), Reply(DialogResult.OK))
+        Assert.Equal({"VLEACH", "VLEACH Error"}, Captions)
+        Assert.False(File.Exists(dir & "NoConc_GWIMP.dat"))
+        Finish(main)
+    End Sub
+End Class
