@@ -43,8 +43,9 @@ End Class
 Public Class RunInputTests
 
     ''' <summary>
-    ''' A polygon with no initial concentrations runs (checkParameters gives it a zero row); an
-    ''' input the model refuses ends in the run's error message and no output files.
+    ''' Before a run the graph asks for one; a polygon with no initial concentrations runs
+    ''' (checkParameters gives it a zero row); an input the model refuses ends in the run's error
+    ''' message and no output files.
     ''' </summary>
     <Fact>
     Public Sub PolygonWithoutConcentrationsRunsAndARefusedInputIsReported()
@@ -55,6 +56,9 @@ Public Class RunInputTests
                                                                      CType(f, NewPolygon).Button1.PerformClick()
                                                                      Return f.DialogResult
                                                                  End Function)
+        Answering(Sub() main.actProjTREE.SelectedNode = main.actProjTREE.Nodes(0).Nodes(1).Nodes(1), Reply(DialogResult.OK))
+        Assert.Equal({"VleachGUI"}, Captions)
+        Assert.Null(main.vleachout)
         Answering(Sub() main.MenuItem19.PerformClick(), Reply(DialogResult.OK))
         Assert.Equal({"VLEACH"}, Captions)
         Assert.Contains("   10   10         0", File.ReadAllLines(dir & "NoConc.inp"))
@@ -62,8 +66,8 @@ Public Class RunInputTests
 
         File.Delete(dir & "NoConc_GWIMP.dat")
         main.vForm.XmlSchemaInit1.Tables("PolyData").Rows(0)("VolumetricWaterCont") = 0
-        Answering(Sub() main.MenuItem19.PerformClick(), Reply(DialogResult.OK), Reply(DialogResult.OK))
-        Assert.Equal({"VLEACH", "VLEACH Error"}, Captions)
+        Answering(Sub() main.MenuItem19.PerformClick(), Reply(DialogResult.OK), Reply(DialogResult.OK), Reply(DialogResult.OK))
+        Assert.Equal({"VLEACH", "VLEACH Error", "VleachGUI"}, Captions)
         Assert.False(File.Exists(dir & "NoConc_GWIMP.dat"))
         Finish(main)
     End Sub

@@ -12,11 +12,20 @@ Public Module UI
     Public Sub Answering(ByVal action As Action, ByVal ParamArray answers() As Func(Of Form, DialogResult))
         Dim queue As New Queue(Of Func(Of Form, DialogResult))(answers)
         Dim timer As New Timer With {.Interval = 150}
+        Dim idle As Integer = 0
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms
                                        If f.Modal AndAlso f.Visible AndAlso queue.Count > 0 Then
                                            Captions.Add(f.Text)
                                            f.DialogResult = queue.Dequeue()(f)
+                                           Exit For
+                                       ElseIf f.Modal AndAlso f.Visible Then
+                                           ' A dialog nobody expected fails the test instead of hanging it.
+                                           idle += 1
+                                           If idle > 20 Then
+                                               Captions.Add("unanswered: " & f.Text)
+                                               f.DialogResult = DialogResult.Cancel
+                                           End If
                                            Exit For
                                        End If
                                    Next
