@@ -604,7 +604,7 @@ Public Class MIDImainAPP
                 ' failed.
                 projOrg.del(mainTR.SelectedNode.Parent.Index, mainTR.SelectedNode.Index)
                 ' The loop is left right after this, because deleting a row can change the
-                ' collection being enumerated. The row goes at once: removing its node raises AfterSelect.
+                ' collection being enumerated. The row goes at once, as removing the node raises AfterSelect.
                 XmlSchemaProj11.Tables(0).Rows.Remove(row)
                 mainTR.SelectedNode.Remove()
                 Exit Sub
@@ -666,7 +666,7 @@ Public Class MIDImainAPP
                 projOrg.del(mainTR.SelectedNode.Parent.Index, mainTR.SelectedNode.Index)
                 XmlSchemaProj11.Tables(0).Rows.Remove(row)
                 mainTR.SelectedNode.Remove()
-                ' Unlike deletion, removal commits at once.
+                ' The removal is committed at once.
                 XmlSchemaProj11.AcceptChanges()
 
                 Exit Sub
