@@ -183,6 +183,7 @@ Namespace Global.SoftwareFX.ChartFX
             SetStyle(System.Windows.Forms.ControlStyles.ResizeRedraw, True)
         End Sub
 
+        ' Grows when indexed past its end, as the forms set an entry for each column they bind.
         Public Property DataType(ByVal index As Integer) As DataType
             Get
                 While types.Count <= index
@@ -191,10 +192,7 @@ Namespace Global.SoftwareFX.ChartFX
                 Return types(index)
             End Get
             Set(ByVal value As DataType)
-                While types.Count <= index
-                    types.Add(ChartFX.DataType.NotSet)
-                End While
-                types(index) = value
+                If DataType(index) <> value Then types(index) = value
                 Invalidate()
             End Set
         End Property

@@ -14,12 +14,12 @@ Public Class MainWindowTests
         Finish(main)
     End Sub
 
-    ''' <summary>Job 5: opening a listed project shows its parameters and its polygons.</summary>
+    ''' <summary>Job 5: double-clicking a listed project shows its parameters and its polygons.</summary>
     <Fact>
     Public Sub OpeningSampleShowsItsParametersAndPolygons()
         Dim main As MIDImainAPP = StartMain()
         main.mainTR.SelectedNode = main.mainTR.Nodes(0).Nodes(0)
-        main.openSelectedNode()
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.mainTR, {EventArgs.Empty})
         Pump()
         Assert.Equal("Sample Project - TCE", main.vForm.editTitle.Text)
         Assert.Equal("Trichloroethylene", main.vForm.editChemicalName.Text)
