@@ -35,10 +35,7 @@ Public Class EditTests
         Dim polygons As TreeNode = main.actProjTREE.Nodes(0).Nodes(0).Nodes(0)
         Answering(Sub() Click(input.LinkLabel1), Reply(DialogResult.Cancel))
         Assert.Equal(2, input.ListBox1.Items.Count)
-        Answering(Sub() Click(input.LinkLabel1), Function(f As Form)
-                                                      CType(f, NewPolygon).Button1.PerformClick()
-                                                      Return f.DialogResult
-                                                  End Function)
+        Answering(Sub() Click(input.LinkLabel1), Reply(DialogResult.OK))
         Assert.Equal({"Spill", "Landfill", "Polygon1"}, From n As TreeNode In polygons.Nodes Select n.Text)
         Assert.Equal(3, input.XmlSchemaInit1.Tables("SimData").Rows(0)("NoPoly"))
 

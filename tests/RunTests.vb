@@ -52,10 +52,7 @@ Public Class RunInputTests
         Dim dir As String = ProjectTests.Folder("NoConc")
         Dim main As MIDImainAPP = StartMain()
         Answering(Sub() main.MenuItem3.PerformClick(), ProjectTests.Fill("NoConc", Nothing))
-        Answering(Sub() EditTests.Click(main.vForm.LinkLabel1), Function(f As Form)
-                                                                     CType(f, NewPolygon).Button1.PerformClick()
-                                                                     Return f.DialogResult
-                                                                 End Function)
+        Answering(Sub() EditTests.Click(main.vForm.LinkLabel1), Reply(DialogResult.OK))
         Answering(Sub() main.actProjTREE.SelectedNode = main.actProjTREE.Nodes(0).Nodes(1).Nodes(1), Reply(DialogResult.OK))
         Assert.Equal({"VleachGUI"}, Captions)
         Assert.Null(main.vleachout)
