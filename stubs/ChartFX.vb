@@ -55,7 +55,19 @@ Namespace Global.SoftwareFX.ChartFX
     Public Class SeriesAttributes
         Public LineWidth As Short = 1
         Public Legend As String
-        Public Visible As Boolean = True
+        Friend Owner As Chart
+        Private shown As Boolean = True
+
+        ' Showing or hiding a series redraws its chart at once.
+        Public Property Visible() As Boolean
+            Get
+                Return shown
+            End Get
+            Set(ByVal value As Boolean)
+                shown = value
+                If Owner IsNot Nothing Then Owner.Invalidate()
+            End Set
+        End Property
     End Class
 
     Public Class ConditionalAttributes
@@ -65,11 +77,17 @@ Namespace Global.SoftwareFX.ChartFX
     ' Series(n) beyond the entries the designer adds.
     Public Class GrowingList(Of T As New)
         Inherits System.Collections.Generic.List(Of T)
+        Private ReadOnly created As Action(Of T)
+
+        Public Sub New(Optional ByVal onCreate As Action(Of T) = Nothing)
+            created = onCreate
+        End Sub
 
         Default Public Shadows ReadOnly Property Item(ByVal index As Integer) As T
             Get
                 While Count <= index
                     Add(New T)
+                    If created IsNot Nothing Then created(MyBase.Item(Count - 1))
                 End While
                 Return MyBase.Item(index)
             End Get
@@ -165,7 +183,7 @@ Namespace Global.SoftwareFX.ChartFX
         Public Palette, DesignTimeData As String
         Public BorderObject As Object
         Public ReadOnly Titles As New GrowingList(Of TitleDockable)
-        Public ReadOnly Series As New GrowingList(Of SeriesAttributes)
+        Public ReadOnly Series As New GrowingList(Of SeriesAttributes)(Sub(s) s.Owner = Me)
         Public ReadOnly ConditionalAttributes As New System.Collections.Generic.List(Of ConditionalAttributes)
         Public ReadOnly MenuBarObj As New CommandBar
         Public ReadOnly ToolBarObj As New CommandBar

@@ -75,6 +75,12 @@ Public Class ProjectFileTests
         Finish(main)
     End Sub
 
+    ''' <summary>The saved .vlh is one XML document, with nothing of an older file after it.</summary>
+    Shared Sub WellFormed(ByVal file As String)
+        Dim doc As New Xml.XmlDocument
+        doc.Load(file)
+    End Sub
+
     ''' <summary>Job 8: Save writes the edits to the .vlh; Save As makes a new project with them and opens it.</summary>
     <Fact>
     Public Sub SaveAndSaveAsKeepTheEdits()
@@ -85,6 +91,7 @@ Public Class ProjectFileTests
         main.vForm.editSimTime.Text = "35"
         main.vForm.editSimTime.DataBindings(0).WriteValue()
         main.MenuItem6.PerformClick()
+        WellFormed(dir & "Saved.vlh")
         Answering(Sub() main.MenuItem17.PerformClick(), Reply(DialogResult.No))
         main.mainTR.SelectedNode = main.mainTR.Nodes(0).Nodes(1)
         main.MenuItem13.PerformClick()
@@ -92,8 +99,9 @@ Public Class ProjectFileTests
 
         main.vForm.editSimTime.Text = "45"
         main.vForm.editSimTime.DataBindings(0).WriteValue()
-        Answering(Sub() main.MenuItem7.PerformClick(), Choose(copy.TrimEnd("\"c) & ".vlh"))
+        Answering(Sub() main.MenuItem7.PerformClick(), Choose(copy.TrimEnd("\"c)))
         Assert.Equal({"Sample", "Saved", "SavedCopy"}, ProjectTests.Listed(main))
+        WellFormed(copy & "SavedCopy.vlh")
         Assert.Equal("SavedCopy", main.projOrg.actName)
         Assert.Equal("45", main.vForm.editSimTime.Text)
         Finish(main)
@@ -102,7 +110,7 @@ Public Class ProjectFileTests
     ''' <summary>Job 13: Close with Cancel keeps the project open, Don't Save drops the edits, Save keeps them.</summary>
     <Fact>
     Public Sub CloseDialogCancelsDiscardsOrSaves()
-        ProjectTests.Folder("Closing")
+        Dim dir As String = ProjectTests.Folder("Closing")
         Dim main As MIDImainAPP = StartMain()
         Answering(Sub() main.MenuItem3.PerformClick(), ProjectTests.Fill("Closing", "Sample"))
         main.vForm.editTitle.Text = "Edited"
@@ -117,6 +125,7 @@ Public Class ProjectFileTests
         main.vForm.editTitle.Text = "Edited"
         main.vForm.editTitle.DataBindings(0).WriteValue()
         Answering(Sub() main.MenuItem17.PerformClick(), Reply(DialogResult.OK))
+        WellFormed(dir & "Closing.vlh")
         main.MenuItem13.PerformClick()
         Assert.Equal("Edited", main.vForm.editTitle.Text)
         Finish(main)

@@ -343,7 +343,7 @@ Public Class MIDImainAPP
                 SaveFileDialog1.Title = "Save As ..."
                 SaveFileDialog1.InitialDirectory = Application.StartupPath & "\Projects"
                 SaveFileDialog1.DefaultExt = "vlh"
-                SaveFileDialog1.Filter = "Creates Project Folder\Project File|z.vlh"
+                SaveFileDialog1.Filter = "Creates Project Folder\Project File|.vlh"
 
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                     SaveFileDialog1.FileName = WindowsPath(SaveFileDialog1.FileName)

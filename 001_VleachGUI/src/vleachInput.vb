@@ -79,7 +79,7 @@ Public Class VleachInput
 
         Try
 
-            fs = New FileStream(newfileName, FileMode.OpenOrCreate)
+            fs = New FileStream(newfileName, FileMode.Create)
             XmlSchemaInit1.WriteXml(fs)
             fs.Close()
 
@@ -96,7 +96,7 @@ Public Class VleachInput
 
         Try
             filename = pFilename
-            fs = New FileStream(filename, FileMode.OpenOrCreate)
+            fs = New FileStream(filename, FileMode.Create)
             XmlSchemaInit1.WriteXml(fs)
             fs.Close()
 
