@@ -86,4 +86,42 @@ Public Class EditTests
         Assert.Equal(2, poly.DataView1.Count)
         Finish(main)
     End Sub
+
+    ''' <summary>Job 7: after a polygon's plot option is set to No, another polygon is chosen, viewed and deleted.</summary>
+    <Fact>
+    Public Sub PlotOptionNoLeavesTheListWorking()
+        Dim main As MIDImainAPP = OpenCopy("PlotNo")
+        Dim input As VleachInput = main.vForm
+        Dim polygons As TreeNode = main.actProjTREE.Nodes(0).Nodes(0).Nodes(0)
+        Answering(Sub() Click(input.LinkLabel1), Reply(DialogResult.OK))
+        main.actProjTREE.SelectedNode = polygons.Nodes(2)
+        input.fmPoly.RadioButton2.Checked = True
+        main.actProjTREE.SelectedNode = main.actProjTREE.Nodes(0).Nodes(0)
+        input.ListBox1.SelectedIndex = 1
+        Click(input.LinkLabel4)
+        Assert.Equal("Landfill", main.actProjTREE.SelectedNode.Text)
+
+        main.actProjTREE.SelectedNode = main.actProjTREE.Nodes(0).Nodes(0)
+        Click(input.LinkLabel3)
+        Assert.Equal({"Spill", "Polygon1"}, From n As TreeNode In polygons.Nodes Select n.Text)
+        Assert.Equal({"Y", "N"}, From r As DataRow In input.XmlSchemaInit1.Tables("PolyData").Rows Select CStr(r("PlotVariable")))
+        Finish(main)
+    End Sub
+
+    ''' <summary>Job 7: a saved project with one polygon lists it when opened, and Delete Polygon deletes it.</summary>
+    <Fact>
+    Public Sub OnePolygonIsListedAndDeleted()
+        Dim main As MIDImainAPP = OpenCopy("OnePolygon")
+        main.vForm.ListBox1.SelectedIndex = 1
+        Click(main.vForm.LinkLabel3)
+        main.MenuItem6.PerformClick()
+        Answering(Sub() main.MenuItem17.PerformClick(), Reply(DialogResult.No))
+        main.mainTR.SelectedNode = main.mainTR.Nodes(0).Nodes(1)
+        main.MenuItem13.PerformClick()
+        Assert.Equal("Spill", main.vForm.ListBox1.SelectedValue)
+        Click(main.vForm.LinkLabel3)
+        Assert.Equal(0, main.actProjTREE.Nodes(0).Nodes(0).Nodes(0).Nodes.Count)
+        Assert.Equal(0, main.vForm.XmlSchemaInit1.Tables("PolyData").Rows.Count)
+        Finish(main)
+    End Sub
 End Class

@@ -13,6 +13,10 @@ Partial Public Class FrmPoly
         ' A child window shares its MDI parent's BindingContext, as on Windows; Mono hands it to
         ' the designer's bindings only when it is set before the form is created.
         Me.BindingContext = pf.BindingContext
+        ' Mono repaints a grid whose rows are reset only when their number changes, so another
+        ' polygon's concentrations stayed on screen.
+        AddHandler CType(BindingContext(DataView1), CurrencyManager).ListChanged, Sub() DataGrid1.Invalidate()
+        pf.GiveCaptionsAList(Me)
         ds = d
         pForm = pf
 

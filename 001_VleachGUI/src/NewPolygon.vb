@@ -37,7 +37,7 @@ Public Class NewPolygon
         Me.AcceptButton = Me.Button1
         Me.CancelButton = Me.Button2
         Me.ClientSize = New System.Drawing.Size(292, 92)
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.Button2, Me.Button1, Me.Label1})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.Button1, Me.Button2, Me.Label1})
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False

@@ -23,6 +23,8 @@ Public Class VleachInput
         ' the designer's bindings only when it is set before the form is created.
         Me.BindingContext = midi.BindingContext
         midi.ShowRowChanges(XmlSchemaInit1)
+        midi.KeepSelection(ListBox1)
+        midi.GiveCaptionsAList(Me)
         projectPath = ppath
         pFilename = pPathName
         projName = pName
@@ -47,8 +49,10 @@ Public Class VleachInput
         Dim RefData1 As String
         saveFlag = False
         cancelFlag = False
-        ' Mono's DataGrid refuses a new current row until it has a window, even while hidden.
-        DataGrid1.Handle.ToString()
+        ' Hidden grids do nothing on Windows. Mono's answer each move to a new row and throw
+        ' before they have counted the rows, which stops the polygon list from being filled.
+        DataGrid1.DataSource = Nothing
+        DataGrid2.DataSource = Nothing
         pForm.MenuItem8.Enabled = True
         pForm.MenuItem21.Enabled = False
         pForm.MenuItem3.Enabled = False
