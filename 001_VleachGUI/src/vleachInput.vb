@@ -348,8 +348,6 @@ skipCheck:
 
     Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         Dim LRow As DataRow
-        ' Read before the commit, which clears the list's selection under Mono.
-        Dim selected As Object = ListBox1.SelectedValue
 
         ' Committing first makes every row Unchanged, so Delete only marks rows and the For Each
         ' loops keep running. Deleted cell rows are skipped by the RowState test.
@@ -357,7 +355,7 @@ skipCheck:
 
         For Each LRow In XmlSchemaInit1.Tables(1).Rows
             ' Look for the Reference in the poly table and remove it
-            If selected = LRow(0) Then
+            If ListBox1.SelectedValue = LRow(0) Then
                 ' remove the selected node from the PolySelected
                 Dim nodess As TreeNode
 
