@@ -38,10 +38,10 @@ Partial Class MIDImainAPP
     Public Sub ShowRowChanges(ByVal data As DataSet)
         Dim table As DataTable
         For Each table In data.Tables
-            Dim manager As BindingManagerBase = BindingContext(table)
+            Dim manager As CurrencyManager = CType(BindingContext(table), CurrencyManager)
             AddHandler table.RowChanged, Sub(sender As Object, e As DataRowChangeEventArgs)
                                              If e.Action = DataRowAction.Change Then
-                                                 CType(BindingContext(e.Row.Table), CurrencyManager).Refresh()
+                                                 manager.Refresh()
                                                  CType(BindingContext(data, e.Row.Table.TableName), CurrencyManager).Refresh()
                                              End If
                                          End Sub
