@@ -86,8 +86,9 @@ Namespace Global.SoftwareFX.ChartFX
         Default Public Shadows ReadOnly Property Item(ByVal index As Integer) As T
             Get
                 While Count <= index
-                    Add(New T)
-                    If created IsNot Nothing Then created(MyBase.Item(Count - 1))
+                    Dim entry As New T
+                    Add(entry)
+                    If created IsNot Nothing Then created(entry)
                 End While
                 Return MyBase.Item(index)
             End Get
