@@ -33,6 +33,8 @@ Module StartModule1
             Exit Sub
         End If
         Dim outputsheet As New Excel.Worksheet
+        Dim fileStream As FileStream
+        Dim fileReader As StreamReader
 
         Try
             excelApp.Visible = True
@@ -48,8 +50,8 @@ Module StartModule1
             Dim strLine() As String
             Dim strWord As String
 
-            Dim fileStream As New FileStream(Trim(file), IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
-            Dim fileReader As New StreamReader(fileStream)
+            fileStream = New FileStream(Trim(file), IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
+            fileReader = New StreamReader(fileStream)
 
             Dim strLineTrim As String
             strLineTrim = fileReader.ReadLine
@@ -78,9 +80,12 @@ Module StartModule1
             ' end of file.
             While strLineTrim <> Nothing
                 cntWord = 0
+                ' A shorter row leaves its last cells empty, not holding the row above's words.
+                Array.Clear(strHeader, 0, intNumWords)
                 ' -- Cycle through columns in each row --
                 For Each strWord In strLine
-                    If strWord.Length > 0 Then
+                    ' Words past the first line's count are left out.
+                    If strWord.Length > 0 And cntWord < intNumWords Then
                         strHeader(cntWord) = strWord
                         cntWord = cntWord + 1
                     End If
@@ -110,6 +115,8 @@ Module StartModule1
         Catch ex As Exception
             ' -- DISPLAY ERROR --
             MsgBox(ex.Message, Nothing, "EXCEL Export Error")
+            If Not fileReader Is Nothing Then fileReader.Close()
+            If Not fileStream Is Nothing Then fileStream.Close()
             outputsheet = Nothing
             excelApp = Nothing
         End Try
