@@ -1,8 +1,7 @@
 ' Stand-in for SoftwareFX ChartFX, a commercial chart renderer that is not on this machine.
 ' It holds only the members and types that VleachOutputGraph and RamChlorOuput name, and keeps
 ' what is set. It paints its titles and each YData column of its DataSource against the X column
-' (or the row order) as a plain line, with the axis range and the Label column's values beside the
-' points, and nothing more.
+' (or the row order) as a plain line, with the axis range, and nothing more.
 Imports System.Drawing
 
 Namespace Global.SoftwareFX.ChartFX
@@ -12,7 +11,6 @@ Namespace Global.SoftwareFX.ChartFX
         NotSet = 0
         X = 1
         YData = 2
-        Label = 3
     End Enum
 
     Public Enum ClearDataFlag
@@ -303,10 +301,6 @@ Namespace Global.SoftwareFX.ChartFX
             g.DrawString(x1.ToString("G4"), Font, Brushes.Black, area.Right - 40, area.Bottom + 2)
             g.DrawString(AxisX.Title.Text, Font, Brushes.Black, area.Left + area.Width \ 2 - 60, area.Bottom + 16)
             Dim xc As Integer = XColumn()
-            Dim lc As Integer = -1
-            For i As Integer = 0 To table.Columns.Count - 1
-                If DataType(i) = ChartFX.DataType.Label Then lc = i
-            Next
             Dim colours() As Color = {Color.Blue, Color.Red, Color.Green, Color.Orange, Color.Purple, Color.Brown, Color.Black}
             Dim n As Integer = 0
             g.SetClip(area)
@@ -316,7 +310,6 @@ Namespace Global.SoftwareFX.ChartFX
                     For r As Integer = 0 To table.Rows.Count - 1
                         Dim xv As Double = Value(r, xc), yv As Double = Value(r, c)
                         If Not Double.IsNaN(xv) AndAlso Not Double.IsNaN(yv) Then
-                            If lc >= 0 AndAlso n = 0 Then g.DrawString(CStr(table.Rows(r)(lc)), Font, Brushes.Gray, CSng(area.Left + (xv - x0) / (x1 - x0) * area.Width) + 4, CSng(area.Bottom - (yv - y0) / (y1 - y0) * area.Height) - 6)
                             points.Add(New PointF(CSng(area.Left + (xv - x0) / (x1 - x0) * area.Width), CSng(area.Bottom - (yv - y0) / (y1 - y0) * area.Height)))
                         End If
                     Next

@@ -40,6 +40,8 @@ Public Class GraphTests
         Assert.Equal({"Depth", "Landfill"}, From c As DataColumn In soil.Columns Select c.ColumnName)
         Assert.Equal(12, soil.Rows.Count)
         Assert.Equal("Landfill, Time = 15 Years", graph.Chart1.Titles(1).Text)
+        ' The profile's X axis is the concentration.
+        Assert.Equal(CDbl(soil.Compute("Max(Landfill)", "")), graph.Chart1.AxisX.Max, 6)
         Finish(main)
     End Sub
 End Class

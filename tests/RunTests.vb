@@ -24,6 +24,10 @@ Public Class RunTests
         Assert.Equal({"Sample.inp", "Sample.out", "Sample.prf", "Sample.prm", "Sample_GWIMP.dat", "Sample_SOILIMP.dat"}, main.FileListBox1.Items.Cast(Of String)())
         Assert.Equal({"Spill;Y;10;10", "Landfill;Y;15;12"}, File.ReadAllLines(SampleFile("GraphOutVariable.var")))
         Dim firstFlux As String = File.ReadAllLines(SampleFile("Sample_GWIMP.dat"))(0)
+        ' The written .inp reads back, its polygon count line included.
+        Dim imported As New Import
+        imported.importINPFile(SampleFile("Sample.inp"))
+        Assert.Equal(2, imported.getDataset().Tables("PolyData").Rows.Count)
 
         main.mainTR.SelectedNode = main.mainTR.Nodes(0).Nodes(0)
         main.FileListBox1.SelectedItem = "Sample_GWIMP.dat"

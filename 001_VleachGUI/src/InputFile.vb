@@ -13,7 +13,7 @@ Public Class InputFile
         'Write out title of project
         writer.WriteLine(CStr(DRow(0)))
         'Write out Chemical Name - Useless data
-        writer.WriteLine(CStr(DRow(1)))
+        writer.WriteLine(validate(CStr(DRow(1)), 3, True))
         'Write out NoPoly, pollimit, inltop, inlbot
         buffer = validate(CStr(DRow(2)), 10, True) & validate(CStr(DRow(3)), 10, True) & _
                     validate(CStr(DRow(4)), 10, True) & validate(CStr(DRow(5)), 10, True)

@@ -75,7 +75,7 @@ Public Class VleachOutputGraph
         Try
             Dim tlin, newTime As String
             filename = projOrg.actFlderPath & "\" & filename & ".dat"
-            fs = New FileStream(filename, FileMode.Open, FileAccess.ReadWrite)
+            fs = New FileStream(filename, FileMode.Open, FileAccess.Read)
             sr = New StreamReader(fs)
             If RadioButton2.Checked Then
                 SoilLoad(sr)
@@ -311,7 +311,6 @@ Public Class VleachOutputGraph
                 For iter As Integer = 1 To ClbGWIMP.Items.Count
                     If iter = DataIDX Then
                         Chart1.DataType(1) = DataType.X
-                        Chart1.DataType(1) = DataType.Label
                     Else
                         Chart1.DataType(iter) = DataType.Ignore
                     End If
