@@ -169,6 +169,15 @@ Public Class ProjectFileTests
         Answering(Sub() main.MenuItem16.PerformClick(), Reply(DialogResult.Yes))
         Assert.Equal({"Sample"}, ProjectTests.Listed(main))
         Assert.False(Directory.Exists(deleted))
+
+        ' A project opened from a folder that holds other files loses only its own files.
+        File.WriteAllText(removed & "notes.txt", "")
+        Answering(Sub() main.MenuItem21.PerformClick(), Choose(removed & "Removed.vlh"))
+        Answering(Sub() main.MenuItem17.PerformClick(), Reply(DialogResult.No))
+        Answering(Sub() main.MenuItem16.PerformClick(), Reply(DialogResult.Yes))
+        Assert.Equal({"Sample"}, ProjectTests.Listed(main))
+        Assert.False(File.Exists(removed & "Removed.vlh"))
+        Assert.True(File.Exists(removed & "notes.txt"))
         main.mainTR.SelectedNode = main.mainTR.Nodes(0).Nodes(0)
         Assert.Equal(Application.StartupPath & "\Projects\Sample\", main.Label8.Text)
         Finish(main)

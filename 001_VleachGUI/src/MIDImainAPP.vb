@@ -388,15 +388,15 @@ Public Class MIDImainAPP
         dirFileName = Application.StartupPath & "\SystemFiles\ProjectDir.pds"
         Dim wr As FileStream
         Try
-            ' Truncate needs ProjectDir.pds to exist already. If it does not, the open throws and
-            ' the catch returns without writing anything.
-            wr = New FileStream(dirFileName, FileMode.Truncate)
+            ' Create writes ProjectDir.pds whether or not it exists; a failure is shown.
+            wr = New FileStream(dirFileName, FileMode.Create)
             XmlSchemaProj11.WriteXml(wr)
             wr.Close()
         Catch ex As Exception
             If Not wr Is Nothing Then
                 wr.Close()
             End If
+            MsgBox(ex.Message, , "Project List Error")
             Exit Sub
         End Try
     End Sub
@@ -595,7 +595,12 @@ Public Class MIDImainAPP
                     ' This moves the working directory off the project folder, because a folder
                     ' that is the current directory cannot be deleted.
                     Directory.SetCurrentDirectory(Application.StartupPath)
-                    Directory.Delete(treePath, True)
+                    ' Only this project's files go; the folder goes too, with the graph file of
+                    ' the last run, once nothing else is left in it.
+                    For Each treeFile As String In New String() {".vlh", ".inp", ".out", ".prm", ".prf", "_GWIMP.dat", "_SOILIMP.dat"}
+                        File.Delete(treePath & "\" & treeName & treeFile)
+                    Next
+                    If Directory.GetFileSystemEntries(treePath).Length = Directory.GetFiles(treePath, "GraphOutVariable.var").Length Then Directory.Delete(treePath, True)
                 Catch ex As Exception
                     MsgBox(ex.Message, MsgBoxStyle.OKOnly, "Error")
                 End Try

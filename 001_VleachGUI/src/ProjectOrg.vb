@@ -41,7 +41,7 @@ Public Class ProjectOrg
         Dim file As String = Application.StartupPath & "\SystemFiles\ProjectDir.pds"
 
         Try
-            ' If the file cannot be opened, the exception is swallowed and ds1 keeps whatever it
+            ' If the file cannot be opened, the exception is shown and ds1 keeps whatever it
             ' held before, because Clear runs only after a successful open.
             fs = New FileStream(file, FileMode.Open)
             ds1.Clear()
@@ -49,6 +49,7 @@ Public Class ProjectOrg
             fs.Close()
         Catch ex As Exception
             If fs IsNot Nothing Then fs.Close()
+            MsgBox(ex.Message, , "Project List Error")
         End Try
 
         ' loadTree adds every project under Nodes(0), so these roots must exist before it runs.

@@ -71,6 +71,7 @@ Public Class RamChlorOuput
             Chart1.AxisX.Gridlines = True
             Chart1.AxisY.Gridlines = True
             Chart1.Titles(0).Text = "Mass Discharge  vs. Distance at Time =" & CStr(ListBox1.SelectedItem) & " Years"
+            Label2.Text = "Mass Discharge  vs. Distance at Time =" & CStr(ListBox1.SelectedItem) & " Years"
         End If
 
 
@@ -152,7 +153,7 @@ Public Class RamChlorOuput
 
 
             fileName = projorg.actFlderPath + "variables.var"
-            strm = New System.IO.FileStream(fileName, IO.FileMode.Open, IO.FileAccess.ReadWrite)
+            strm = New System.IO.FileStream(fileName, IO.FileMode.Open, IO.FileAccess.Read)
             rd = New System.IO.StreamReader(strm)
             myString = rd.ReadLine
 
@@ -249,7 +250,7 @@ Public Class RamChlorOuput
             ' fileName is replaced by the full path here, so setFile must reset it to a bare
             ' name before the next call.
             fileName = projorg.actFlderPath + fileName + ".csv"
-            strm = New System.IO.FileStream(fileName, IO.FileMode.Open, IO.FileAccess.ReadWrite)
+            strm = New System.IO.FileStream(fileName, IO.FileMode.Open, IO.FileAccess.Read)
             rd = New System.IO.StreamReader(strm)
             myString = rd.ReadLine
             k = 0
@@ -313,8 +314,8 @@ Public Class RamChlorOuput
             rd.Close()
             strm.Close()
         Catch E As Exception
-            rd.Close()
-            strm.Close()
+            If Not rd Is Nothing Then rd.Close()
+            If Not strm Is Nothing Then strm.Close()
             MsgBox("load ouput" + E.Message)
         End Try
 

@@ -110,7 +110,7 @@ Public Class VleachInput
         End Try
     End Sub
     ''' <summary>
-    ''' If the file cannot be opened, d keeps its previous contents and the error is swallowed. A
+    ''' If the file cannot be opened, d keeps its previous contents and the error is shown. A
     ''' failure inside ReadXml leaves d cleared or only partly filled.
     ''' </summary>
     Public Sub readXMLdata(ByVal filename As String, ByVal d As DataSet)
@@ -123,7 +123,7 @@ Public Class VleachInput
             fs.Close()
         Catch ex As Exception
             If Not fs Is Nothing Then fs.Close()
-
+            MsgBox(ex.Message, 0, "VLEACH Error")
         End Try
     End Sub
 
@@ -187,7 +187,10 @@ Public Class VleachInput
         Dim vl As New Process()
 
         vl.EnableRaisingEvents = True
-        Process.Start(Application.StartupPath & "\SystemFiles\VleachForGUI.exe").WaitForExit()
+        vl.StartInfo.FileName = Application.StartupPath & "\SystemFiles\VleachForGUI.exe"
+        vl.Start()
+        vl.WaitForExit()
+        vl.Dispose()
 
 
         MsgBox("VLEACH Model Simulation has completed", 0, "VLEACH")
