@@ -97,26 +97,26 @@ Public Class RamChlorOuput
             ' Mass discharge sets seven DataType entries and the other sets nine. Entries 0
             ' and 1 match in both; entries 2 and 3 differ.
             If (RadioButton3.Checked = True) Then
-                Me.Chart1.DataType(0) = CType(-2, SoftwareFX.ChartFX.DataType)
-                Chart1.DataType(1) = CType(1, SoftwareFX.ChartFX.DataType)
+                Me.Chart1.DataType(0) = DataType.Ignore
+                Chart1.DataType(1) = DataType.X
 
-                Chart1.DataType(2) = CType(2, SoftwareFX.ChartFX.DataType)
-                Chart1.DataType(3) = CType(2, SoftwareFX.ChartFX.DataType)
-                Chart1.DataType(4) = CType(2, SoftwareFX.ChartFX.DataType)
-                Chart1.DataType(5) = CType(2, SoftwareFX.ChartFX.DataType)
-                Chart1.DataType(6) = CType(2, SoftwareFX.ChartFX.DataType)
+                Chart1.DataType(2) = DataType.YData
+                Chart1.DataType(3) = DataType.YData
+                Chart1.DataType(4) = DataType.YData
+                Chart1.DataType(5) = DataType.YData
+                Chart1.DataType(6) = DataType.YData
             Else
-                Chart1.DataType(0) = CType(-2, SoftwareFX.ChartFX.DataType)
-                Chart1.DataType(1) = CType(1, SoftwareFX.ChartFX.DataType)
+                Chart1.DataType(0) = DataType.Ignore
+                Chart1.DataType(1) = DataType.X
 
-                Chart1.DataType(2) = CType(-2, SoftwareFX.ChartFX.DataType)
-                Chart1.DataType(3) = CType(-2, SoftwareFX.ChartFX.DataType)
-                Chart1.DataType(4) = CType(2, SoftwareFX.ChartFX.DataType)
-                Chart1.DataType(5) = CType(2, SoftwareFX.ChartFX.DataType)
-                Chart1.DataType(6) = CType(2, SoftwareFX.ChartFX.DataType)
+                Chart1.DataType(2) = DataType.Ignore
+                Chart1.DataType(3) = DataType.Ignore
+                Chart1.DataType(4) = DataType.YData
+                Chart1.DataType(5) = DataType.YData
+                Chart1.DataType(6) = DataType.YData
 
-                Chart1.DataType(7) = CType(2, SoftwareFX.ChartFX.DataType)
-                Chart1.DataType(8) = CType(2, SoftwareFX.ChartFX.DataType)
+                Chart1.DataType(7) = DataType.YData
+                Chart1.DataType(8) = DataType.YData
             End If
 
 
