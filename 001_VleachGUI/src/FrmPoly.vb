@@ -252,7 +252,6 @@ Partial Public Class FrmPoly
 
     Private Sub editPolyTitle_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles editPolyTitle.TextChanged
         Dim nr As DataRow
-        Dim x As Boolean = True
 
 
         Try
@@ -262,7 +261,7 @@ Partial Public Class FrmPoly
             DataView1.RowFilter = "PolyTitle = '" & editPolyTitle.Text.Replace("'", "''") & "'"
             ' editTitle is true only while the title box has focus. Text changes that come from
             ' moving between bound rows therefore never rename anything.
-            If editTitle = x Then
+            If editTitle = True Then
                 For Each nr In ds.Tables(2).Rows
                     If nr(0) = title Then
                         nr(0) = editPolyTitle.Text
@@ -322,14 +321,13 @@ Partial Public Class FrmPoly
     ''' </summary>
     Private Sub RadioButton1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
 
-        Dim x As Boolean = True
         Dim r As DataRow
 
         ds.AcceptChanges()
         Try
             For Each r In ds.Tables(1).Rows
                 If r(0) = editPolyTitle.Text Then
-                    If RadioButton1.Checked = x Then
+                    If RadioButton1.Checked = True Then
                         r("PlotVariable") = "Y"
                         Exit Sub
                     Else

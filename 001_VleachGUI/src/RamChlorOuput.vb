@@ -237,7 +237,6 @@ Public Class RamChlorOuput
     Public Sub LoadOuput()
         Dim splitOut() As String
         Dim strm As System.IO.Stream
-        Dim fnd As Boolean = True
         Dim rd As System.IO.StreamReader
         Dim myString As String
         Dim arg(0) As Object
@@ -301,8 +300,8 @@ Public Class RamChlorOuput
 
 
                 Else
-                    ' fnd is always True, so this exits once any matching row has been seen.
-                    If (found = fnd) Then
+                    ' This exits once any matching row has been seen.
+                    If (found = True) Then
                         Exit Do
                     End If
                 End If
@@ -329,8 +328,7 @@ Public Class RamChlorOuput
     ''' flagFirst and leaves fileName as it is.
     ''' </summary>
     Public Sub setFile()
-        Dim trueCheck As Boolean = True
-        If (flagFirst = trueCheck) Then
+        If (flagFirst = True) Then
             flagFirst = False
             Exit Sub
         Else
@@ -428,13 +426,12 @@ Public Class RamChlorOuput
     ''' to become checked and its series is shown.
     ''' </summary>
     Private Sub CheckedListBox1_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles CheckedListBox1.ItemCheck
-        Dim trueCheck As Boolean = True
         If (CheckedListBox1.Items.Count <> 5) Then
 
 
         Else
             ' The first event once the list holds five items is ignored.
-            If (Firstflag = trueCheck) Then
+            If (Firstflag = True) Then
                 Firstflag = False
 
 

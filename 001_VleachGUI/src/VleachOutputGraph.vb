@@ -216,7 +216,6 @@ Public Class VleachOutputGraph
     Private Sub setOptions()
         Dim tmp, tlin, pup, puc As String
         Dim newPolySet() As String
-        Dim setOpts As Boolean = True
         Dim fs As FileStream
         Dim sr As StreamReader
         Try
@@ -241,7 +240,7 @@ Public Class VleachOutputGraph
                 End If
                 tlin = sr.ReadLine
             Loop
-            If err = setOpts Then
+            If err = True Then
                 ClbGWIMP.Items.Add("Total", True)
             End If
         Catch
