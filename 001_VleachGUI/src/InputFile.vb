@@ -63,7 +63,6 @@ Public Class InputFile
     ''' the first charlen characters, e.g. "123456" at 5 gives "12345".
     ''' </summary>
     Function validate(ByVal itm As String, ByVal charlen As Integer, ByVal num As Boolean) As String
-        Dim str As String
         Dim strlen As Integer
         Dim i As Integer
 
@@ -75,8 +74,7 @@ Public Class InputFile
             itm = " " & itm
         Next
 
-        str = itm.Substring(0, charlen)
-        Return str
+        Return itm.Substring(0, charlen)
 
     End Function
 

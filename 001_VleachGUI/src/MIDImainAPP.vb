@@ -241,7 +241,7 @@ Public Class MIDImainAPP
                 SaveFileDialog1.Title = "New VLEACH Project"
                 SaveFileDialog1.InitialDirectory = Application.StartupPath & "\Projects"
                 SaveFileDialog1.DefaultExt = "vlh"
-                Dim strPrjN, strPrjPath, locationPath, fileName As String
+                Dim strPrjN, strPrjPath, fileName As String
 
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                     SaveFileDialog1.FileName = WindowsPath(SaveFileDialog1.FileName)
@@ -259,7 +259,6 @@ Public Class MIDImainAPP
                     ''REPLACE WITH OLD FOLDER WITH OLD NAME FOR COPYING
                     strPrjN = strPrjN & SaveFileDialog1.FileName.Substring(SaveFileDialog1.FileName.LastIndexOf("\"), SaveFileDialog1.FileName.Length - SaveFileDialog1.FileName.LastIndexOf("\"))
                     File.Copy(Application.StartupPath & "\SystemFiles\SysProjStart.vlh", strPrjN)
-                    locationPath = strPrjN
                     strPrjN = SaveFileDialog1.FileName.Substring(SaveFileDialog1.FileName.LastIndexOf("\") + 1, SaveFileDialog1.FileName.LastIndexOf(".") - SaveFileDialog1.FileName.LastIndexOf("\") - 1)
                     fileName = strPrjN
                     mainTR.Nodes(0).Nodes.Add(fileName)
@@ -336,7 +335,7 @@ Public Class MIDImainAPP
     End Sub
 
     Public Sub saveAS()
-        Dim strPrjN, strPrjPath, locationPath, fileName As String
+        Dim strPrjN, strPrjPath, fileName As String
         Select Case projectType
             Case "VLEACH"
                 SaveFileDialog1.Reset()
@@ -359,7 +358,6 @@ Public Class MIDImainAPP
                     ' The input form writes its parameters to the new .vlh path before the old
                     ' project is closed.
                     vForm.SaveAS(strPrjN)
-                    locationPath = strPrjN
                     strPrjN = SaveFileDialog1.FileName.Substring(SaveFileDialog1.FileName.LastIndexOf("\") + 1, SaveFileDialog1.FileName.LastIndexOf(".") - SaveFileDialog1.FileName.LastIndexOf("\") - 1)
                     fileName = strPrjN
 

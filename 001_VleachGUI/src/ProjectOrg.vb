@@ -95,20 +95,16 @@ Public Class ProjectOrg
         End Select
     End Sub
     Function actRetrievePath() As String
-        Dim path As String = actPath
-        Return path
+        Return actPath
     End Function
     Function actRetrieveName() As String
-        Dim name As String = actName
-        Return name
+        Return actName
     End Function
     Function actRetrieveFlderPath() As String
-        Dim name As String = actFlderPath
-        Return name
+        Return actFlderPath
     End Function
     Function retrievePath(ByVal rootIDX As Integer, ByVal itemIDX As Integer) As String
-        Dim path As String = pathTree.Nodes(rootIDX).Nodes(itemIDX).Text
-        Return path
+        Return pathTree.Nodes(rootIDX).Nodes(itemIDX).Text
     End Function
     Sub del(ByVal rootIDX As Integer, ByVal itemIDX As Integer)
         ' Removes the path only; the name node and the dataset row stay.

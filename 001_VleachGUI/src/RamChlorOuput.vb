@@ -239,11 +239,7 @@ Public Class RamChlorOuput
         Dim strm As System.IO.Stream
         Dim rd As System.IO.StreamReader
         Dim myString As String
-        Dim arg(0) As Object
-        Dim ObjArr(8) As Object
-        Dim k As Object
         Dim p As Object
-        Dim chartArr() As Object
         Dim found As Boolean
         Try
             ' fileName is replaced by the full path here, so setFile must reset it to a bare
@@ -252,8 +248,6 @@ Public Class RamChlorOuput
             strm = New System.IO.FileStream(fileName, IO.FileMode.Open, IO.FileAccess.Read)
             rd = New System.IO.StreamReader(strm)
             myString = rd.ReadLine
-            k = 0
-            ReDim chartArr(8)
             If (RadioButton3.Checked <> True) Then
                 If (RadioButton1.Checked = True) Then
 

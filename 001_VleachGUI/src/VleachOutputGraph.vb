@@ -214,7 +214,7 @@ Public Class VleachOutputGraph
         End If
     End Sub
     Private Sub setOptions()
-        Dim tmp, tlin, pup, puc As String
+        Dim tlin, pup, puc As String
         Dim newPolySet() As String
         Dim fs As FileStream
         Dim sr As StreamReader
@@ -225,8 +225,7 @@ Public Class VleachOutputGraph
             LbSOILIMP.Items.Clear()
             tlin = sr.ReadLine
             Do Until tlin = Nothing
-                tmp = tlin
-                newPolySet = tmp.Split(";")
+                newPolySet = tlin.Split(";")
                 ' Only lines flagged Y are listed; fields 2 and 3 carry the time and the member
                 ' count.
                 If Trim(newPolySet(1)) = "Y" Then

@@ -74,8 +74,6 @@ Module StartModule1
             ' that many cells.
             ReDim strHeader(intNumWords - 1)
 
-            Dim starIndex As Integer = 1 ' initialize to start pos
-
             ' An empty or all-space line equals Nothing here, so reading stops there as well as at
             ' end of file.
             While strLineTrim <> Nothing
