@@ -88,7 +88,7 @@ Public Class VleachInput
             fs.Close()
 
         Catch ex As Exception
-            MsgBox(ex.Message, 0, "VLEACH Error")
+            MsgBox(ex.Message, MsgBoxStyle.OKOnly, "VLEACH Error")
             If Not fs Is Nothing Then fs.Close()
         End Try
 
@@ -105,7 +105,7 @@ Public Class VleachInput
             fs.Close()
 
         Catch ex As Exception
-            MsgBox(ex.Message, 0, "VLEACH Error")
+            MsgBox(ex.Message, MsgBoxStyle.OKOnly, "VLEACH Error")
             If Not fs Is Nothing Then fs.Close()
         End Try
     End Sub
@@ -123,7 +123,7 @@ Public Class VleachInput
             fs.Close()
         Catch ex As Exception
             If Not fs Is Nothing Then fs.Close()
-            MsgBox(ex.Message, 0, "VLEACH Error")
+            MsgBox(ex.Message, MsgBoxStyle.OKOnly, "VLEACH Error")
         End Try
     End Sub
 
@@ -173,7 +173,7 @@ Public Class VleachInput
             File.Copy(Application.StartupPath & "\ModelOut\GWIMP.DAT", projectPath & projName & "_GWIMP.dat", True)
             File.Copy(Application.StartupPath & "\ModelOut\SOILIMP.DAT", projectPath & projName & "_SOILIMP.dat", True)
         Catch ex As Exception
-            MsgBox("Model has encountered an error, Please check Input Parameters and retry", 0, "VLEACH Error")
+            MsgBox("Model has encountered an error, Please check Input Parameters and retry", MsgBoxStyle.OKOnly, "VLEACH Error")
         End Try
     End Sub
 
@@ -193,7 +193,7 @@ Public Class VleachInput
         vl.Dispose()
 
 
-        MsgBox("VLEACH Model Simulation has completed", 0, "VLEACH")
+        MsgBox("VLEACH Model Simulation has completed", MsgBoxStyle.OKOnly, "VLEACH")
 
     End Sub
 
@@ -241,7 +241,7 @@ skipCheck:
             Next
 
         Catch ex As Exception
-            MsgBox(ex.Message, 0, "VLEACH Error")
+            MsgBox(ex.Message, MsgBoxStyle.OKOnly, "VLEACH Error")
         End Try
 
     End Sub
