@@ -10,7 +10,7 @@ Public Class VleachOutputGraph
     Dim dat As New DataSet
     Dim DataIDX As Integer
     Dim outtime(), outs, polycell() As String
-    Dim err As Boolean = False
+    Dim plotFound As Boolean = False
     Dim xMin, xMax, yMin, yMax, sxMin, sxMax, syMin, syMax As Double
     Public Sub New(ByVal p As ProjectOrg, ByVal midi As MIDImainAPP)
         MyBase.New()
@@ -233,13 +233,13 @@ Public Class VleachOutputGraph
                     LbSOILIMP.Items.Add(newPolySet(0))
                     'times as string
                     pup += newPolySet(2) & ";"
-                    'polynomial members as string
+                    'polygon cell counts as string
                     puc += newPolySet(3) & ";"
-                    err = True
+                    plotFound = True
                 End If
                 tlin = sr.ReadLine
             Loop
-            If err = True Then
+            If plotFound = True Then
                 ClbGWIMP.Items.Add("Total", True)
             End If
         Catch
@@ -287,9 +287,9 @@ Public Class VleachOutputGraph
             End If
             clearData()
 
-            ' err stays False unless setOptions found a compound flagged Y; the chart is then left
-            ' empty.
-            If err = False Then Exit Sub
+            ' plotFound stays False unless setOptions found a compound flagged Y; the chart is then
+            ' left empty.
+            If plotFound = False Then Exit Sub
 
             ' The file name must be reset before LoadOuput prefixes the folder, and the columns
             ' must exist before rows are filled.
