@@ -250,7 +250,7 @@ Public Class MIDImainAPP
                     strPrjN = SaveFileDialog1.FileName ''//PATH WITH PREVIOUS NAME
                     ' Example: "C:\App\Projects\Site1.vlh" gives the folder
                     ' "C:\App\Projects\Site1". The next steps give the file
-                    ' "C:\App\Projects\Site1\Site1.vlh" and the name "Site1". The substring at 235
+                    ' "C:\App\Projects\Site1\Site1.vlh" and the name "Site1". The file name's substring
                     ' keeps its leading backslash.
                     strPrjN = strPrjN.Remove(SaveFileDialog1.FileName.LastIndexOf("."), SaveFileDialog1.FileName.Length - SaveFileDialog1.FileName.LastIndexOf("."))
                     Directory.CreateDirectory(strPrjN) ''//CREATE FOLDER WITH OLD NAME
@@ -627,7 +627,7 @@ Public Class MIDImainAPP
     Private Sub MenuItem18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem18.Click
         closeproject()
         ' The list is saved after the project is closed. closeFlag is False here, so closeproject
-        ' does not exit and the exit happens at 560.
+        ' does not exit and the exit happens below.
         saveDIR()
         Application.Exit()
     End Sub
