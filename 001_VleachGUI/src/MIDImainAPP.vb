@@ -531,7 +531,7 @@ Public Class MIDImainAPP
         Me.NewProject()
     End Sub
 
-    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem15.Click
+    Private Sub MenuItem15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem15.Click
         projNEW("VLEACH")
     End Sub
 
